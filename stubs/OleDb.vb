@@ -85,51 +85,20 @@ Namespace System.Data.OleDb
     End Class
 
     Public Class OleDbParameter
-
-        Private ReadOnly m_param As MySqlParameter
+        Inherits StandInParameter
 
         Friend Sub New(ByVal param As MySqlParameter)
-            m_param = param
+            MyBase.New(param)
         End Sub
-
-        Public Property Value As Object
-            Get
-                Return m_param.Value
-            End Get
-            Set(ByVal value As Object)
-                m_param.Value = value
-            End Set
-        End Property
 
     End Class
 
     Public Class OleDbDataReader
-
-        Private ReadOnly m_reader As MySqlDataReader
+        Inherits StandInDataReader
 
         Friend Sub New(ByVal reader As MySqlDataReader)
-            m_reader = reader
+            MyBase.New(reader)
         End Sub
-
-        Public Function Read() As Boolean
-            Return m_reader.Read()
-        End Function
-
-        Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
-            Get
-                Return m_reader.GetValue(ordinal)
-            End Get
-        End Property
-
-        Public Sub Close()
-            m_reader.Close()
-        End Sub
-
-        Public ReadOnly Property IsClosed As Boolean
-            Get
-                Return m_reader.IsClosed
-            End Get
-        End Property
 
     End Class
 

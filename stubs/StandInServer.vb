@@ -1,6 +1,6 @@
-' Part of the stand-ins in stubs/ (see README): the logon that the OO4O, OLE DB and ODP.NET
-' stand-ins share, to the stand-in MariaDB server on this machine, where the service names the
-' database.
+' Part of the stand-ins in stubs/ (see README): what the OO4O, OLE DB and ODP.NET stand-ins share,
+' the logon to the stand-in MariaDB server on this machine, where the service names the database,
+' and the reader and parameter of the OLE DB and ODP.NET stand-ins.
 Friend Module StandInServer
 
     Friend Function Connection(ByVal service As String, ByVal user As String, ByVal password As String) As MySqlConnection
@@ -30,3 +30,58 @@ Friend Module StandInServer
     End Function
 
 End Module
+
+''' <summary>
+''' The reader that the OLE DB and ODP.NET stand-ins share: OleDbDataReader and OracleDataReader.
+''' </summary>
+Public Class StandInDataReader
+
+    Private ReadOnly m_reader As MySqlDataReader
+
+    Friend Sub New(ByVal reader As MySqlDataReader)
+        m_reader = reader
+    End Sub
+
+    Public Function Read() As Boolean
+        Return m_reader.Read()
+    End Function
+
+    Default Public ReadOnly Property Item(ByVal ordinal As Integer) As Object
+        Get
+            Return m_reader.GetValue(ordinal)
+        End Get
+    End Property
+
+    Public Sub Close()
+        m_reader.Close()
+    End Sub
+
+    Public ReadOnly Property IsClosed As Boolean
+        Get
+            Return m_reader.IsClosed
+        End Get
+    End Property
+
+End Class
+
+''' <summary>
+''' The parameter that the OLE DB and ODP.NET stand-ins share: OleDbParameter and OracleParameter.
+''' </summary>
+Public Class StandInParameter
+
+    Private ReadOnly m_param As MySqlParameter
+
+    Friend Sub New(ByVal param As MySqlParameter)
+        m_param = param
+    End Sub
+
+    Public Property Value As Object
+        Get
+            Return m_param.Value
+        End Get
+        Set(ByVal value As Object)
+            m_param.Value = value
+        End Set
+    End Property
+
+End Class

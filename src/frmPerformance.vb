@@ -264,7 +264,7 @@ Public Class frmPerformance
             MsgBox(strMessage, MsgBoxStyle.Exclamation Or MsgBoxStyle.OKOnly, Me.Text)
         Finally
             If oleDbCmd IsNot Nothing Then
-                If Not oleDbDR.IsClosed Then
+                If oleDbDR IsNot Nothing AndAlso Not oleDbDR.IsClosed Then
                     oleDbDR.Close()
                 End If
                 oleDbCmd = Nothing
@@ -321,7 +321,7 @@ Public Class frmPerformance
             MsgBox(strMessage, MsgBoxStyle.Exclamation Or MsgBoxStyle.OKOnly, Me.Text)
         Finally
             If oraCmd IsNot Nothing Then
-                If Not oraDR.IsClosed Then
+                If oraDR IsNot Nothing AndAlso Not oraDR.IsClosed Then
                     oraDR.Close()
                 End If
                 oraCmd = Nothing

@@ -78,6 +78,24 @@ Public Class FormTests
     End Sub
 
     ''' <summary>
+    ''' A select whose first pass fails, here for want of the EMP table: the Catch shows the message
+    ''' box, and the Finally still runs to the end and gives the cursor back.
+    ''' </summary>
+    <Theory>
+    <InlineData("SelOra"), InlineData("SelODP")>
+    Public Sub SelectWithoutTableShowsMessage(ByVal job As String)
+        Query("RENAME TABLE EMP TO EMP_AWAY")
+        Try
+            Using form As frmPerformance = ShowForm("5")
+                Assert.Equal(form.Text, Click(form, "cmd" & job))
+                Assert.Equal(Cursors.Default, form.Cursor)
+            End Using
+        Finally
+            Query("RENAME TABLE EMP_AWAY TO EMP")
+        End Try
+    End Sub
+
+    ''' <summary>
     ''' A count that is not a number: the Catch shows a message box titled with the form's text, and
     ''' the label keeps its caption.
     ''' </summary>

@@ -478,7 +478,7 @@ Public Class frmPerformance
             dtStart = Date.Now
             For j = 1 To cnt
                 oraCmd = New OracleCommand(m_strSqlIN1, oraConn)
-                oraParam = oraCmd.Parameters.Add("EMPNO", OleDbType.Numeric)
+                oraParam = oraCmd.Parameters.Add("EMPNO", OracleDbType.Decimal)
                 ' The ODP.NET test inserts EMPNO 1 to cnt, the same values as the OLE DB test.
                 oraParam.Value = j
                 oraCmd.ExecuteNonQuery()

@@ -5,6 +5,7 @@
 Namespace Oracle.DataAccess.Client
 
     Public Enum OracleDbType
+        [Decimal]
         Varchar2
     End Enum
 

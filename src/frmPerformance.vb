@@ -216,7 +216,7 @@ Public Class frmPerformance
 
     End Sub
 
-    Private Sub cmdSelOra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelOra.Click, cmdSelMS.Click
+    Private Sub cmdSelOleDb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdSelOra.Click, cmdSelMS.Click
         Dim strConn As String = "Data Source=" + Me.txtService.Text.Trim _
             + ";User id=" + Me.txtUserID.Text.Trim _
             + ";Password=" + Me.txtPasswd.Text.Trim _
@@ -380,7 +380,7 @@ Public Class frmPerformance
 
     End Sub
 
-    Private Sub cmdInsOra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInsOra.Click, cmdInsMS.Click
+    Private Sub cmdInsOleDb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdInsOra.Click, cmdInsMS.Click
         Dim strConn As String = "Data Source=" + Me.txtService.Text.Trim _
             + ";User id=" + Me.txtUserID.Text.Trim _
             + ";Password=" + Me.txtPasswd.Text.Trim _
@@ -548,7 +548,7 @@ Public Class frmPerformance
 
     End Sub
 
-    Private Sub cmdUpdOra_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdOra.Click, cmdUpdMS.Click
+    Private Sub cmdUpdOleDb_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdUpdOra.Click, cmdUpdMS.Click
         Dim strConn As String = "Data Source=" + Me.txtService.Text.Trim _
             + ";User id=" + Me.txtUserID.Text.Trim _
             + ";Password=" + Me.txtPasswd.Text.Trim _
